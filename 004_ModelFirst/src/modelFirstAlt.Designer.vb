@@ -5,6 +5,15 @@ Imports System.ComponentModel
 Imports System.Xml.Serialization
 Imports System.Runtime.Serialization
 
+<Assembly: EdmSchemaAttribute()>
+#Region "EDM Relationship Metadata"
+
+<Assembly: EdmRelationshipAttribute("modelFirstAlt", "ProjekteMitarbeiter", "Projekte", Metadata.Edm.RelationshipMultiplicity.Many, GetType(Projekte), "Mitarbeiter", Metadata.Edm.RelationshipMultiplicity.One, GetType(Mitarbeiter))>
+<Assembly: EdmRelationshipAttribute("modelFirstAlt", "MitarbeiterProjektMitarbeiterZuordnung", "Mitarbeiter", Metadata.Edm.RelationshipMultiplicity.One, GetType(Mitarbeiter), "ProjektMitarbeiterZuordnung", Metadata.Edm.RelationshipMultiplicity.Many, GetType(ProjektMitarbeiterZuordnung), True)>
+<Assembly: EdmRelationshipAttribute("modelFirstAlt", "ProjekteProjektMitarbeiterZuordnung", "Projekte", Metadata.Edm.RelationshipMultiplicity.One, GetType(Projekte), "ProjektMitarbeiterZuordnung", Metadata.Edm.RelationshipMultiplicity.Many, GetType(ProjektMitarbeiterZuordnung), True)>
+
+#End Region
+
 
 Public Class modelFirstAltContainer
     Inherits ObjectContext

@@ -1,5 +1,3 @@
-Imports System.Data.SQLite
-
 Module FrischeDatenbank
     ''' <summary>
     ''' Builds a new SQLite file from the given script, in a folder of its own that |DataDirectory|
@@ -10,9 +8,9 @@ Module FrischeDatenbank
         IO.Directory.CreateDirectory(ordner)
         AppDomain.CurrentDomain.SetData("DataDirectory", ordner)
         Dim pfad As String = IO.Path.Combine(ordner, datei)
-        Using verbindung As New SQLiteConnection("data source=" & pfad)
+        Using verbindung As New Data.SQLite.SQLiteConnection("data source=" & pfad)
             verbindung.Open()
-            Using befehl As SQLiteCommand = verbindung.CreateCommand()
+            Using befehl = verbindung.CreateCommand()
                 befehl.CommandText = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, skript))
                 befehl.ExecuteNonQuery()
             End Using

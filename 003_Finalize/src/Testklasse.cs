@@ -1,6 +1,3 @@
-using global::Microsoft.VisualBasic;
-using global::System;
-
 namespace Finalize
 {
     internal class Testklasse 

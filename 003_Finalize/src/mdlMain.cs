@@ -1,10 +1,9 @@
-using global::Microsoft.VisualBasic;
-using global::System;
+using System;
+using System.Threading;
 
 namespace Finalize
 {
-    [global::Microsoft.VisualBasic.CompilerServices.StandardModule]
-    internal sealed class mdlMain
+    internal static class mdlMain
     {
         [STAThread]
         public static void Main()
@@ -17,8 +16,8 @@ namespace Finalize
             // reachable from this method.
             GC.Collect();
             // Pauses one second before the closing message is printed.
-            global::System.Threading.Thread.Sleep(1000);
-            global::System.Console.WriteLine("Beide Objekte sind nun nicht mehr in Verwendung!");
+            Thread.Sleep(1000);
+            Console.WriteLine("Beide Objekte sind nun nicht mehr in Verwendung!");
         }
     }
 }
